@@ -39,7 +39,7 @@ Public Class frmMain
 
     Private Sub GetActiveSourcePath()
         sTemplateSource = My.Application.Info.DirectoryPath
-        sTemplateSource += "\templates\"
+        sTemplateSource = Path.Combine(sTemplateSource, "templates")
     End Sub
 
     Private Sub GetActiveRootPath()
