@@ -254,7 +254,7 @@ Public Class frmMain
     End Sub
 
     Private Sub DoLaunchAmps()
-        Dim sAmps As String = My.Application.Info.DirectoryPath & "\reload.exe"
+        Dim sAmps As String = Path.Combine(My.Application.Info.DirectoryPath, "reload.exe")
         Try
             Process.Start(sAmps)
         Catch ex As Exception
