@@ -15,10 +15,6 @@ End Enum
 
 Public Class iGColHdrDoubleClickEventArgs
     Inherits EventArgs
-    Public ReadOnly ColIndex As Integer
-    Public Sub New(ByVal iCol As Integer)
-        ColIndex = iCol
-    End Sub
 End Class
 
 Public Class iGRowPattern
@@ -211,7 +207,7 @@ Public Class iGrid
         AddHandler grid.SizeChanged, Sub(s, e) FillCols()
         AddHandler grid.ColumnStateChanged, Sub(s, e) FillCols()
         AddHandler grid.ColumnWidthChanged, Sub(s, e) FillCols()
-        AddHandler grid.ColumnHeaderMouseDoubleClick, Sub(s, e) RaiseEvent ColHdrDoubleClick(Me, New iGColHdrDoubleClickEventArgs(e.ColumnIndex))
+        AddHandler grid.ColumnHeaderMouseDoubleClick, Sub(s, e) RaiseEvent ColHdrDoubleClick(Me, New iGColHdrDoubleClickEventArgs)
     End Sub
 
     Public Shadows Property BorderStyle As iGBorderStyle
