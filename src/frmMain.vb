@@ -241,6 +241,7 @@ Public Class frmMain
     End Sub
 
     Private Sub DoSetDefault()
+        If iGridDatabase.CurRow Is Nothing Then Exit Sub
         ' Appending "" turns a Nothing cell text into an empty string.
         Dim sDefault As String = iGridDatabase.CurRow.Cells("Name").Text & ""
         iniLibrary.SaveSetting("General", "Database", sDefault)
@@ -258,6 +259,7 @@ Public Class frmMain
         Try
             Process.Start(sAmps)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         End
     End Sub

@@ -113,6 +113,10 @@ Public Class frmMainTests
             dgv.CurrentCell = alpha
             dgv.GetType.GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(alpha.ColumnIndex, alpha.RowIndex)})
             Assert.Equal("Alpha", frm.txtActive.Text)
+
+            dgv.CurrentCell = Nothing
+            frm.cmdSelect.PerformClick()
+            Assert.Equal("Alpha", frm.txtActive.Text)
         End Using
         Using frm As frmMain = ShowMain()
             Assert.Equal("Alpha", frm.txtActive.Text)
