@@ -1,8 +1,5 @@
-Imports TenTec.Windows
 Imports TenTec.Windows.iGridLib
 Imports System.IO
-Imports System.Security.Permissions
-Imports Microsoft.Win32
 
 Public Class frmMain
 
