@@ -35,21 +35,16 @@ Public Class frmMain
     End Sub
 
     Private Sub GetActiveSourcePath()
-        sTemplateSource = My.Application.Info.DirectoryPath
-        sTemplateSource = Path.Combine(sTemplateSource, "templates")
+        sTemplateSource = Path.Combine(My.Application.Info.DirectoryPath, "templates")
     End Sub
 
     Private Sub GetActiveRootPath()
         ' The trailing backslash is required because PopulateGrid appends "database\" directly.
-        Dim sPath As String = "C:\AMPS\"
-        sRootPath = sPath
+        sRootPath = "C:\AMPS\"
     End Sub
 
     Private Sub GetActiveLibrary()
-        Dim sTemp As String
-        Dim [lib] As String = iniLibrary.GetSetting("General/Database", "MyLibrary")
-        sTemp = [lib]
-        txtActive.Text = sTemp
+        txtActive.Text = iniLibrary.GetSetting("General/Database", "MyLibrary")
     End Sub
 
     ''' <summary>
@@ -80,7 +75,6 @@ Public Class frmMain
             row.Cells("Name").Value = TrimFSOName(foundFile)
             row.Cells("Database").Value = foundFile
             row.Cells("Type").Value = "Access"
-            row = Nothing
             iCountLibraries += 1
         Next
         If iCountLibraries = 0 Then
@@ -116,7 +110,6 @@ Public Class frmMain
                 .Width = 30
                 .AllowMoving = False
             End With
-            c0 = Nothing
 
             Dim c1 As iGCol
             c1 = iGridDatabase.Cols.Add
@@ -127,7 +120,6 @@ Public Class frmMain
                 .AllowSizing = True
                 .AllowMoving = True
             End With
-            c1 = Nothing
 
             Dim c2 As iGCol
             c2 = iGridDatabase.Cols.Add
@@ -138,7 +130,6 @@ Public Class frmMain
                 .AllowSizing = True
                 .AllowMoving = True
             End With
-            c2 = Nothing
 
             Dim c3 As iGCol
             c3 = iGridDatabase.Cols.Add
@@ -149,7 +140,6 @@ Public Class frmMain
                 .AllowSizing = True
                 .AllowMoving = True
             End With
-            c3 = Nothing
 
             Dim c4 As iGCol
             c4 = iGridDatabase.Cols.Add
@@ -158,7 +148,6 @@ Public Class frmMain
                 .Text = "Obj"
                 .Visible = False
             End With
-            c4 = Nothing
         End With
     End Sub
 
