@@ -211,7 +211,7 @@ Partial Class frmMain
         'iGridDatabase
         '
         Me.iGridDatabase.BackColor = System.Drawing.Color.Transparent
-        Me.iGridDatabase.BorderStyle = CType(3, TenTec.Windows.iGridLib.iGBorderStyle)
+        Me.iGridDatabase.BorderStyle = TenTec.Windows.iGridLib.iGBorderStyle.Flat
         Me.iGridDatabase.DefaultAutoGroupRow.Height = 35
         Me.iGridDatabase.DefaultRow.Height = 35
         Me.iGridDatabase.DefaultRow.NormalCellHeight = 35
